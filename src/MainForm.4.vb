@@ -439,7 +439,7 @@ Partial Public Class MainForm
         Chart1.Series(0).Color = System.Drawing.Color.FromArgb(200, 0, 0)
 
         Chart1.Series.Add(SmodeSeries)
-        Chart1.Series(0).Color = System.Drawing.Color.FromArgb(0, 140, 0)
+        Chart1.Series(1).Color = System.Drawing.Color.FromArgb(0, 140, 0)
 
         Compression_Label.Text = "Time Compression"
         Label_Range.Text = "P-Mode and S-Mode Range"
@@ -499,7 +499,7 @@ Partial Public Class MainForm
         Chart1.Series.Add(PmodeSeries)
         Chart1.Series(0).Color = System.Drawing.Color.FromArgb(200, 0, 0)
         Chart1.Series.Add(SmodeSeries)
-        Chart1.Series(0).Color = System.Drawing.Color.FromArgb(0, 140, 0)
+        Chart1.Series(1).Color = System.Drawing.Color.FromArgb(0, 140, 0)
 
         Compression_Label.Text = "Time Compression"
         Label_Range.Text = "P-Mode and S-Mode Range"

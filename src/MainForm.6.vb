@@ -4,8 +4,6 @@ Imports System.Math
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    Public Delegate Sub SetTextCallback(ByVal text As String)
-
     Private Sub ComboBox_Range_TextChanged(sender As Object, e As EventArgs) Handles ComboBox_Range.TextChanged
         ' Unparsable text sets both limits to NaN, which returns the axis to automatic scaling,
         ' and hides the units.
