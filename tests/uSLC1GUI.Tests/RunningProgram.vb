@@ -90,6 +90,11 @@ Friend NotInheritable Class RunningProgram
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        ' A test that failed may have left dialogs open: they close first.
+        For Each dialog As Form In Application.OpenForms.Cast(Of Form).Reverse().Where(Function(f) f IsNot Window AndAlso f.Visible).ToArray()
+            dialog.Invoke(Sub() dialog.Close())
+            Thread.Sleep(300)
+        Next
         If Not Window.IsDisposed Then Later(Sub() Window.Close())
         Do Until UiThread.Join(100)
             Dim save As Global.uSLC1GUI.SaveChangedParameters = Visible(Of Global.uSLC1GUI.SaveChangedParameters)()
