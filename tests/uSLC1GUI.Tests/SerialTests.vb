@@ -1,7 +1,6 @@
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports uSLC1GUI
-Imports Settings = uSLC1GUI.My.MySettings
 
 ' The jobs that talk to the controller, against its stand-in on a pseudo-terminal pair.
 Public Class SerialTests
@@ -138,7 +137,6 @@ Public Class SerialTests
         Assert.All(samples, Sub(l) Assert.Matches("^PM:\d+ SM:\d+ HD:\d+ SN:\d+ LSC:\d+ LSD:-?\d+$", l))
         Dim numbers As Long() = samples.Select(Function(l) Long.Parse(Regex.Match(l, "SN:(\d+)").Groups(1).Value)).ToArray()
         Assert.Equal(numbers.Length - 1, numbers.Last() - numbers.First())
-        Settings.Default.Reload()
     End Sub
 
     Private Shared Function Descendants(parent As Control) As IEnumerable(Of Control)
