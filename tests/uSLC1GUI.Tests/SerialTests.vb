@@ -117,7 +117,7 @@ Public Class SerialTests
         Dim chooser As Form = Application.OpenForms.Cast(Of Form).First(Function(f) f.Visible AndAlso f.Text.StartsWith("Select a Log File"))
         Program.Ui(Sub()
                        Dim all As IEnumerable(Of Control) = Descendants(chooser)
-                       all.OfType(Of ComboBox).First(Function(c) c.Text = "logfile1.txt" OrElse c.Text.EndsWith(".txt")).Text = log
+                       all.OfType(Of ComboBox).First(Function(c) c.Text.EndsWith(".txt")).Text = log
                        all.OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = "Save").PerformClick()
                    End Sub)
         Program.Completes(shown)
