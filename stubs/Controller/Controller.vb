@@ -62,12 +62,14 @@ Module Controller
         Return String.Join(" ", p, s, heater, SampleNumber, code, CodeData(code, p, s, heater))
     End Function
 
-    Sub QueueCodes(all As Boolean)
+    ' A regular round carries the status codes; after a command, its echo and the whole block.
+    Sub QueueCodes(status As Boolean)
         Pending.Clear()
-        If all Then
+        If status Then
             For Each code As Integer In {8, 10, 11, 15, 110, 111, 112, 113, 121, 122}
                 If code <> 15 OrElse State = 5 Then Pending.Enqueue(code)
             Next
+            Return
         End If
         For code As Integer = 101 To 104 : Pending.Enqueue(code) : Next
         For code As Integer = 130 To 161 : Pending.Enqueue(code) : Next
