@@ -278,6 +278,9 @@ Public Class Command
                 ' The percentage is converted back to 0–255 here, the same way it is when the
                 ' parameters are sent.
                 HeaterDrive = Param2_NumericUpDown.Value * 255 / 100
+                If State = 2 Then HeaterValue2 = HeaterDrive
+                If State = 4 Then HeaterValue4 = HeaterDrive
+                If State = 6 Then HeaterValue6 = HeaterDrive
             ElseIf State = 3 Then 'Locking
                 LockingTolerance = Param2_NumericUpDown.Value
             ElseIf State = 5 Then 'Locked

@@ -87,8 +87,8 @@ Partial Public Class MainForm
         ' Set up color codes on Pmode, Smode, framework, intensity, Heater
         ' -------------------------------------------------------------------
         Dim ColorPalette(4) As Color
-        ColorPalette(0) = Color.FromArgb(200, 0, 0)    'Red =Pmode
-        ColorPalette(1) = Color.FromArgb(0, 140, 0)    'Green - Smode
+        ColorPalette(0) = Color.FromArgb(0, 140, 0)    'Green =Pmode
+        ColorPalette(1) = Color.FromArgb(200, 0, 0)    'Red - Smode
         ColorPalette(2) = Color.FromArgb(0, 0, 200)    'Blue -  Pmode-Smode
         ColorPalette(3) = Color.FromArgb(200, 100, 0)  'Tan - intensity
         ' PaletteCustomColors is used only when Palette is None.
@@ -241,10 +241,10 @@ Partial Public Class MainForm
         Chart1.Series.Add(PmodeSeries)
         ' Series(0) and Series(1) are indexed by add order. This second Clear leaves only Pmode
         ' and Smode on the chart; ModeDifferenceSeries and HeaterSeries are no longer attached.
-        Chart1.Series(0).Color = Color.FromArgb(200, 0, 0)
+        Chart1.Series(0).Color = Color.FromArgb(0, 140, 0)
 
         Chart1.Series.Add(SmodeSeries)
-        Chart1.Series(1).Color = Color.FromArgb(0, 140, 0)
+        Chart1.Series(1).Color = Color.FromArgb(200, 0, 0)
 
 
         ' *******************************************

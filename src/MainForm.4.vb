@@ -31,6 +31,7 @@ Partial Public Class MainForm
 
             ' The "Invoke" method causes the code to execute the SetText method, in proper form.
             Me.Invoke(d, New Object() {text})
+            Exit Sub
         Else
             Dim sampleAsString() As String
 
@@ -436,10 +437,10 @@ Partial Public Class MainForm
         UnitLabel.Text = "V"
         Chart1.Series.Clear()
         Chart1.Series.Add(PmodeSeries)
-        Chart1.Series(0).Color = System.Drawing.Color.FromArgb(200, 0, 0)
+        Chart1.Series(0).Color = System.Drawing.Color.FromArgb(0, 140, 0)
 
         Chart1.Series.Add(SmodeSeries)
-        Chart1.Series(1).Color = System.Drawing.Color.FromArgb(0, 140, 0)
+        Chart1.Series(1).Color = System.Drawing.Color.FromArgb(200, 0, 0)
 
         Compression_Label.Text = "Time Compression"
         Label_Range.Text = "P-Mode and S-Mode Range"
@@ -497,9 +498,9 @@ Partial Public Class MainForm
         UnitLabel.Text = "V"
         Chart1.Series.Clear()
         Chart1.Series.Add(PmodeSeries)
-        Chart1.Series(0).Color = System.Drawing.Color.FromArgb(200, 0, 0)
+        Chart1.Series(0).Color = System.Drawing.Color.FromArgb(0, 140, 0)
         Chart1.Series.Add(SmodeSeries)
-        Chart1.Series(1).Color = System.Drawing.Color.FromArgb(0, 140, 0)
+        Chart1.Series(1).Color = System.Drawing.Color.FromArgb(200, 0, 0)
 
         Compression_Label.Text = "Time Compression"
         Label_Range.Text = "P-Mode and S-Mode Range"
@@ -588,7 +589,7 @@ Partial Public Class MainForm
             End If
         End If
 
-        NumericUpDown_Scale.Visible = True
+        NumericUpDown_Scale.Visible = Not GraphControl.Text.Equals("Enable Graph")
     End Sub
 
 

@@ -50,7 +50,7 @@ Partial Public Class MainForm
       Graph_Averaging_CheckBox.Visible = False
       Compression_Label.Visible = False
       NumericUpDown_Scale.Visible = False
-      Label_Range.Visible = True
+      Label_Range.Visible = False
       ComboBox_Range.Visible = False
       RangeUnits.Visible = False
       YAxis_Label.Visible = False
@@ -142,7 +142,7 @@ Partial Public Class MainForm
       PmodeCurrentValueCorrection = PmodeCurrentValueCorrection + currentPmodeValue - SuspendPmodeCurrentValue
       SmodeCurrentValueCorrection = SmodeCurrentValueCorrection + currentSmodeValue - SuspendSmodeCurrentValue
       ModeDifferenceCurrentValueCorrection = ModeDifferenceCurrentValueCorrection + currentModeDifferenceValue - SuspendModeDifferenceCurrentValue
-      HeaterCurrentValueCorrection = HeaterCurrentValueCorrection + currentValue - SuspendHeaterCurrentValue
+      HeaterCurrentValueCorrection = HeaterCurrentValueCorrection + currentHeaterValue - SuspendHeaterCurrentValue
 
       SuspendFlag = 0
       ' Clearing ErrorFlag here lets the status display update again on the next tick, even with
@@ -484,7 +484,7 @@ Partial Public Class MainForm
         Command.HeaterValue4 = Command.LCB(24)
         Command.HeaterValue5 = Command.LCB(25)
         Command.HeaterValue6 = Command.LCB(26)
-        Command.HeaterValue7 = Command.LCB(28)
+        Command.HeaterValue7 = Command.LCB(27)
 
         Command.Offset = (Command.LCB(29) * 5) / 1023
         Command.Offset_NumericUpDown.Value = CDec(Command.Offset)

@@ -8,14 +8,14 @@ Imports System.Threading
 Module Controller
     ' LCB slots as the program reads them: 1..4 P/S minimum and maximum counts, 5 mode period,
     ' 6 control register, 7 locking tolerance, 8 relock count, 9..11 gains, 12..19 state durations
-    ' (tenths of a second), 20..26 and 28 the states' heater values, 29 offset, 30 reference level.
+    ' (tenths of a second), 20..27 the states' heater values, 29 offset, 30 reference level.
     ReadOnly Defaults As Integer() = {0, 0, 0, 1023, 1023, 140, 0, 16, 1, 10, 10, 0,
         1200, 1800, 300, 200, 150, 3000, 3600, 1200, 0, 255, 255, 127, 0, 127, 0, 0, 0, 0, 512, 0}
     ' The ranges of the Command dialog's controls, in the same units.
     ReadOnly Low As Integer() = {0, 0, 0, 205, 205, 10, 0, 1, 0, 0, 0, 0,
         0, 100, 10, 10, 10, 0, 10, 10, 0, 0, 0, 0, 0, 0, 0, 0, 0, -511, 0, 0}
     ReadOnly High As Integer() = {0, 818, 818, 1023, 1023, 1200, 7, 498, 10, 32, 32, 32,
-        5000, 36000, 1200, 3000, 36000, 32000, 36000, 36000, 255, 255, 255, 255, 255, 255, 255, 0, 255, 511, 1023, 0}
+        5000, 36000, 1200, 3000, 36000, 32000, 36000, 36000, 255, 255, 255, 255, 255, 255, 255, 255, 0, 511, 1023, 0}
     Const SampleRate As Integer = 6125    ' hundredths of a hertz, as code 8 reports it
     Const FirmwareVersion As Integer = 105
 
@@ -56,7 +56,7 @@ Module Controller
         Dim wave As Double = Math.Sin(2 * Math.PI * SampleNumber / SampleRate)
         Dim p As Integer = CInt(512 + 300 * wave)
         Dim s As Integer = CInt(512 - 300 * wave)
-        Dim heater As Integer = Lcb(If(State = 7, 28, 20 + State))
+        Dim heater As Integer = Lcb(20 + State)
         If Pending.Count = 0 Then QueueCodes(True)
         Dim code As Integer = Pending.Dequeue()
         Return String.Join(" ", p, s, heater, SampleNumber, code, CodeData(code, p, s, heater))

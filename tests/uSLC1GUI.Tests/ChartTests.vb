@@ -23,7 +23,7 @@ Public Class ChartTests
 
             program.Ui(Sub() w.Pmode_Button.PerformClick())
             Assert.Equal({w.PmodeSeries, w.SmodeSeries}, program.Ui(Function() w.Chart1.Series.ToArray()))
-            Assert.Equal({Color.FromArgb(200, 0, 0), Color.FromArgb(0, 140, 0)}, program.Ui(Function() New Color() {w.PmodeSeries.Color, w.SmodeSeries.Color}))
+            Assert.Equal({Color.FromArgb(0, 140, 0), Color.FromArgb(200, 0, 0)}, program.Ui(Function() New Color() {w.PmodeSeries.Color, w.SmodeSeries.Color}))
             Assert.Equal({"P-Mode and S-Mode Range", "P-Mode (Green) and S-Mode (Red)"}, program.Ui(Function() New String() {w.Label_Range.Text, w.Graph_Label.Text}))
             Assert.Equal({0.0, 5.0}, program.Ui(Function() Limits(w)))
         End Using

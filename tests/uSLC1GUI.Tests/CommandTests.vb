@@ -10,6 +10,14 @@ Public Class CommandTests
             Dim command As Command = program.Dialog(Of Command)()
             program.Ui(Sub() command.ComboBox_State.Text = "Heating")
             Assert.Equal({30D, 100D}, program.Ui(Function() New Decimal() {command.Param1_NumericUpDown.Value, command.Param2_NumericUpDown.Value}))
+            ' A heater drive edit is kept when the state is chosen again.
+            program.Ui(Sub() command.Param2_NumericUpDown.Value = 60)
+            program.Raise(command.Param2_NumericUpDown, "OnClick")
+            program.Ui(Sub()
+                           command.ComboBox_State.Text = "Cooling"
+                           command.ComboBox_State.Text = "Heating"
+                       End Sub)
+            Assert.Equal(60D, program.Ui(Function() command.Param2_NumericUpDown.Value))
             program.Ui(Sub()
                            command.Param2_NumericUpDown.Value = 50
                            command.Send_State_Parameters_Button.PerformClick()

@@ -58,7 +58,7 @@ Public Class TelemetryTests
     <Fact>
     Public Sub LockingBlockLoadsIntoTheCommandDialogAndTheLockLabels()
         Dim block As Integer() = {0, 409, 0, 1023, 1023, 140, 3, 16, 1, 20, 10, 0,
-            250, 1800, 300, 200, 150, 3000, 3600, 1200, 0, 255, 255, 127, 0, 127, 0, 0, 0, 0, 614, 0}
+            250, 1800, 300, 200, 150, 3000, 3600, 1200, 0, 255, 255, 127, 0, 127, 0, 64, 0, 0, 614, 0}
         Using program As New RunningProgram()
             Dim w As MainForm = program.Window
             Dim command As Command = program.Command
@@ -68,6 +68,7 @@ Public Class TelemetryTests
             Assert.Equal({CDec(409 * 5 / 1023), 20D, 25D}, program.Ui(Function() New Decimal() {command.PMN_NumericUpDown.Value, command.PG_NumericUpDown.Value, command.Param1_NumericUpDown.Value}))
             Assert.Equal({"Intensity P-Mode", "Blue"}, program.Ui(Function() New String() {command.ComboBox_Lock_Type.Text, command.ComboBox_Lock_Side.Text}))
             Assert.Equal(3, command.Control_Register)
+            Assert.Equal(64, command.HeaterValue7)
         End Using
     End Sub
 End Class
