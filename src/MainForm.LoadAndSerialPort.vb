@@ -3,20 +3,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class MainForm
     Inherits System.Windows.Forms.Form
 
-    ' *******************************************
-    ' **  Define a class for the Charting functions
-    ' *******************************************
-
-    ' *******************************************
-
-    ' *****************************
-    ' Menu stuff starts here
-    ' *****************************
-
-
-    ' *****************************
-
-
     Private Sub MainForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         ' if the log file was opened then close it
         If captureFile IsNot Nothing Then

@@ -11,8 +11,6 @@ Imports System.Windows.Forms.DataVisualization.Charting
 Partial Public Class MainForm
   Inherits System.Windows.Forms.Form
 
-  '**********  6th part - Process Display Button Clicks, Timer, and Range Combo Box  *************************************************
-
   Private Sub Heater_Button_Click(sender As System.Object, e As System.EventArgs) Handles Heater_Button.Click
     ' The ForeColor set here marks which button is active. The Tick handler picks the gauge value
     ' by testing ForeColor for ActiveCaptionText.
