@@ -23,9 +23,9 @@ Partial Class Command
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(Command))
-        Me.Graph_Label = New System.Windows.Forms.Label()
+        Me.Warning_Label = New System.Windows.Forms.Label()
         Me.ComboBox_State = New System.Windows.Forms.ComboBox()
-        Me.State_Command__Label = New System.Windows.Forms.Label()
+        Me.State_Command_Label = New System.Windows.Forms.Label()
         Me.Param1_NumericUpDown = New System.Windows.Forms.NumericUpDown()
         Me.Param1_Label = New System.Windows.Forms.Label()
         Me.Param2_Label = New System.Windows.Forms.Label()
@@ -61,7 +61,7 @@ Partial Class Command
         Me.Command_Label = New System.Windows.Forms.Label()
         Me.Message_Label1 = New System.Windows.Forms.Label()
         Me.Message_Textbox1 = New System.Windows.Forms.TextBox()
-        Me.Label1 = New System.Windows.Forms.Label()
+        Me.Diagnostic_Readouts_Label = New System.Windows.Forms.Label()
         Me.Lock_Side_Label = New System.Windows.Forms.Label()
         Me.ComboBox_Lock_Side = New System.Windows.Forms.ComboBox()
         Me.ComboBox_Lock_Type = New System.Windows.Forms.ComboBox()
@@ -73,14 +73,14 @@ Partial Class Command
         Me.Intensity_Label = New System.Windows.Forms.Label()
         Me.Intensity_NumericUpDown = New System.Windows.Forms.NumericUpDown()
         Me.Load_User_Parameters_Button = New System.Windows.Forms.Button()
-        Me.Save_User_Paraeters_Button = New System.Windows.Forms.Button()
+        Me.Save_User_Parameters_Button = New System.Windows.Forms.Button()
         Me.Send_State_Parameters_Button = New System.Windows.Forms.Button()
         Me.Load_Default_Parameters_Button = New System.Windows.Forms.Button()
         Me.Send_State_Change_Button = New System.Windows.Forms.Button()
         Me.Command_Close_Button = New System.Windows.Forms.Button()
         Me.TextBox_Value0 = New System.Windows.Forms.TextBox()
         Me.Value0_Label = New System.Windows.Forms.Label()
-        Me.Textbox_Value3 = New System.Windows.Forms.TextBox()
+        Me.TextBox_Value3 = New System.Windows.Forms.TextBox()
         Me.Value3_Label = New System.Windows.Forms.Label()
         Me.TextBox_Value2 = New System.Windows.Forms.TextBox()
         Me.Value2_Label = New System.Windows.Forms.Label()
@@ -99,16 +99,16 @@ Partial Class Command
         CType(Me.Intensity_NumericUpDown, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
-        'Graph_Label
+        'Warning_Label
         '
-        Me.Graph_Label.Font = New System.Drawing.Font("Arial", 14.0!)
-        Me.Graph_Label.ForeColor = System.Drawing.Color.Red
-        Me.Graph_Label.Location = New System.Drawing.Point(12, 21)
-        Me.Graph_Label.Name = "Graph_Label"
-        Me.Graph_Label.Size = New System.Drawing.Size(545, 33)
-        Me.Graph_Label.TabIndex = 82
-        Me.Graph_Label.Text = "Warning: Changing Parameters May Make Your Laser Unhappy!"
-        Me.Graph_Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Warning_Label.Font = New System.Drawing.Font("Arial", 14.0!)
+        Me.Warning_Label.ForeColor = System.Drawing.Color.Red
+        Me.Warning_Label.Location = New System.Drawing.Point(12, 21)
+        Me.Warning_Label.Name = "Warning_Label"
+        Me.Warning_Label.Size = New System.Drawing.Size(545, 33)
+        Me.Warning_Label.TabIndex = 82
+        Me.Warning_Label.Text = "Warning: Changing Parameters May Make Your Laser Unhappy!"
+        Me.Warning_Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'ComboBox_State
         '
@@ -121,16 +121,16 @@ Partial Class Command
         Me.ComboBox_State.TabIndex = 102
         Me.ComboBox_State.Text = "Startup"
         '
-        'State_Command__Label
+        'State_Command_Label
         '
-        Me.State_Command__Label.Font = New System.Drawing.Font("Arial", 10.0!)
-        Me.State_Command__Label.Location = New System.Drawing.Point(13, 65)
-        Me.State_Command__Label.Name = "State_Command__Label"
-        Me.State_Command__Label.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.State_Command__Label.Size = New System.Drawing.Size(53, 31)
-        Me.State_Command__Label.TabIndex = 100
-        Me.State_Command__Label.Text = "State"
-        Me.State_Command__Label.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.State_Command_Label.Font = New System.Drawing.Font("Arial", 10.0!)
+        Me.State_Command_Label.Location = New System.Drawing.Point(13, 65)
+        Me.State_Command_Label.Name = "State_Command_Label"
+        Me.State_Command_Label.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.State_Command_Label.Size = New System.Drawing.Size(53, 31)
+        Me.State_Command_Label.TabIndex = 100
+        Me.State_Command_Label.Text = "State"
+        Me.State_Command_Label.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
         'Param1_NumericUpDown
         '
@@ -531,16 +531,16 @@ Partial Class Command
         Me.Message_Textbox1.TabIndex = 144
         Me.Message_Textbox1.Text = "None so far. ;-)"
         '
-        'Label1
+        'Diagnostic_Readouts_Label
         '
-        Me.Label1.Font = New System.Drawing.Font("Arial", 12.0!)
-        Me.Label1.Location = New System.Drawing.Point(159, 413)
-        Me.Label1.Name = "Label1"
-        Me.Label1.RightToLeft = System.Windows.Forms.RightToLeft.No
-        Me.Label1.Size = New System.Drawing.Size(257, 31)
-        Me.Label1.TabIndex = 142
-        Me.Label1.Text = "Diagnostic Readouts"
-        Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
+        Me.Diagnostic_Readouts_Label.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me.Diagnostic_Readouts_Label.Location = New System.Drawing.Point(159, 413)
+        Me.Diagnostic_Readouts_Label.Name = "Diagnostic_Readouts_Label"
+        Me.Diagnostic_Readouts_Label.RightToLeft = System.Windows.Forms.RightToLeft.No
+        Me.Diagnostic_Readouts_Label.Size = New System.Drawing.Size(257, 31)
+        Me.Diagnostic_Readouts_Label.TabIndex = 142
+        Me.Diagnostic_Readouts_Label.Text = "Diagnostic Readouts"
+        Me.Diagnostic_Readouts_Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
         'Lock_Side_Label
         '
@@ -672,19 +672,19 @@ Partial Class Command
         Me.Load_User_Parameters_Button.TabIndex = 147
         Me.Load_User_Parameters_Button.Text = "Load User Paremeters"
         '
-        'Save_User_Paraeters_Button
+        'Save_User_Parameters_Button
         '
-        Me.Save_User_Paraeters_Button.AccessibleDescription = ""
-        Me.Save_User_Paraeters_Button.AccessibleName = ""
-        Me.Save_User_Paraeters_Button.BackgroundImage = My.Resources.Resources.InActiveButton4
-        Me.Save_User_Paraeters_Button.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
-        Me.Save_User_Paraeters_Button.FlatStyle = System.Windows.Forms.FlatStyle.Popup
-        Me.Save_User_Paraeters_Button.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.Save_User_Paraeters_Button.Location = New System.Drawing.Point(376, 373)
-        Me.Save_User_Paraeters_Button.Name = "Save_User_Paraeters_Button"
-        Me.Save_User_Paraeters_Button.Size = New System.Drawing.Size(150, 23)
-        Me.Save_User_Paraeters_Button.TabIndex = 146
-        Me.Save_User_Paraeters_Button.Text = "Save User Parameters"
+        Me.Save_User_Parameters_Button.AccessibleDescription = ""
+        Me.Save_User_Parameters_Button.AccessibleName = ""
+        Me.Save_User_Parameters_Button.BackgroundImage = My.Resources.Resources.InActiveButton4
+        Me.Save_User_Parameters_Button.BackgroundImageLayout = System.Windows.Forms.ImageLayout.Stretch
+        Me.Save_User_Parameters_Button.FlatStyle = System.Windows.Forms.FlatStyle.Popup
+        Me.Save_User_Parameters_Button.ImeMode = System.Windows.Forms.ImeMode.NoControl
+        Me.Save_User_Parameters_Button.Location = New System.Drawing.Point(376, 373)
+        Me.Save_User_Parameters_Button.Name = "Save_User_Parameters_Button"
+        Me.Save_User_Parameters_Button.Size = New System.Drawing.Size(150, 23)
+        Me.Save_User_Parameters_Button.TabIndex = 146
+        Me.Save_User_Parameters_Button.Text = "Save User Parameters"
         '
         'Send_State_Parameters_Button
         '
@@ -771,16 +771,16 @@ Partial Class Command
         Me.Value0_Label.Text = "Value 0"
         Me.Value0_Label.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         '
-        'Textbox_Value3
+        'TextBox_Value3
         '
-        Me.Textbox_Value3.Anchor = System.Windows.Forms.AnchorStyles.Top
-        Me.Textbox_Value3.Location = New System.Drawing.Point(482, 532)
-        Me.Textbox_Value3.Name = "Textbox_Value3"
-        Me.Textbox_Value3.ReadOnly = True
-        Me.Textbox_Value3.Size = New System.Drawing.Size(49, 20)
-        Me.Textbox_Value3.TabIndex = 163
-        Me.Textbox_Value3.Text = "0"
-        Me.Textbox_Value3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.TextBox_Value3.Anchor = System.Windows.Forms.AnchorStyles.Top
+        Me.TextBox_Value3.Location = New System.Drawing.Point(482, 532)
+        Me.TextBox_Value3.Name = "TextBox_Value3"
+        Me.TextBox_Value3.ReadOnly = True
+        Me.TextBox_Value3.Size = New System.Drawing.Size(49, 20)
+        Me.TextBox_Value3.TabIndex = 163
+        Me.TextBox_Value3.Text = "0"
+        Me.TextBox_Value3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'Value3_Label
         '
@@ -847,7 +847,7 @@ Partial Class Command
         Me.ClientSize = New System.Drawing.Size(569, 635)
         Me.Controls.Add(Me.TextBox_Value0)
         Me.Controls.Add(Me.Value0_Label)
-        Me.Controls.Add(Me.Textbox_Value3)
+        Me.Controls.Add(Me.TextBox_Value3)
         Me.Controls.Add(Me.Value3_Label)
         Me.Controls.Add(Me.TextBox_Value2)
         Me.Controls.Add(Me.Value2_Label)
@@ -864,11 +864,11 @@ Partial Class Command
         Me.Controls.Add(Me.ComboBox_Lock_Side)
         Me.Controls.Add(Me.Lock_Side_Label)
         Me.Controls.Add(Me.Load_User_Parameters_Button)
-        Me.Controls.Add(Me.Save_User_Paraeters_Button)
+        Me.Controls.Add(Me.Save_User_Parameters_Button)
         Me.Controls.Add(Me.Send_State_Parameters_Button)
         Me.Controls.Add(Me.Message_Textbox1)
         Me.Controls.Add(Me.Message_Label1)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Diagnostic_Readouts_Label)
         Me.Controls.Add(Me.TextBox_Command)
         Me.Controls.Add(Me.Command_Label)
         Me.Controls.Add(Me.TextBox_Param3)
@@ -906,8 +906,8 @@ Partial Class Command
         Me.Controls.Add(Me.Param1_Label)
         Me.Controls.Add(Me.Param1_NumericUpDown)
         Me.Controls.Add(Me.ComboBox_State)
-        Me.Controls.Add(Me.State_Command__Label)
-        Me.Controls.Add(Me.Graph_Label)
+        Me.Controls.Add(Me.State_Command_Label)
+        Me.Controls.Add(Me.Warning_Label)
         Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
         Me.MaximizeBox = False
         Me.Name = "Command"
@@ -928,9 +928,9 @@ Partial Class Command
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents Graph_Label As System.Windows.Forms.Label
+    Friend WithEvents Warning_Label As System.Windows.Forms.Label
     Friend WithEvents ComboBox_State As System.Windows.Forms.ComboBox
-    Friend WithEvents State_Command__Label As System.Windows.Forms.Label
+    Friend WithEvents State_Command_Label As System.Windows.Forms.Label
     Friend WithEvents Param1_NumericUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents Param1_Label As System.Windows.Forms.Label
     Friend WithEvents Param2_Label As System.Windows.Forms.Label
@@ -970,8 +970,8 @@ Partial Class Command
     Friend WithEvents Message_Label1 As System.Windows.Forms.Label
     Friend WithEvents Message_Textbox1 As System.Windows.Forms.TextBox
     Friend WithEvents Send_State_Parameters_Button As System.Windows.Forms.Button
-    Friend WithEvents Save_User_Paraeters_Button As System.Windows.Forms.Button
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Save_User_Parameters_Button As System.Windows.Forms.Button
+    Friend WithEvents Diagnostic_Readouts_Label As System.Windows.Forms.Label
     Friend WithEvents Load_User_Parameters_Button As System.Windows.Forms.Button
     Friend WithEvents Lock_Side_Label As System.Windows.Forms.Label
     Friend WithEvents ComboBox_Lock_Side As System.Windows.Forms.ComboBox
@@ -985,7 +985,7 @@ Partial Class Command
     Friend WithEvents Intensity_NumericUpDown As System.Windows.Forms.NumericUpDown
     Friend WithEvents TextBox_Value0 As System.Windows.Forms.TextBox
     Friend WithEvents Value0_Label As System.Windows.Forms.Label
-    Friend WithEvents Textbox_Value3 As System.Windows.Forms.TextBox
+    Friend WithEvents TextBox_Value3 As System.Windows.Forms.TextBox
     Friend WithEvents Value3_Label As System.Windows.Forms.Label
     Friend WithEvents TextBox_Value2 As System.Windows.Forms.TextBox
     Friend WithEvents Value2_Label As System.Windows.Forms.Label

@@ -1,12 +1,12 @@
 ''' <summary>
-''' Dialog that turns edits into queued firmware commands. The command code goes in a and the values
-''' in Param1 to Param3, for the main window to send.
+''' Dialog that turns edits into queued firmware commands. The command code goes in CommandCode and
+''' the values in Param1 to Param3, for the main window to send.
 ''' </summary>
 Public Class Command
     '***************PARAMETERS*******************************************
 
-    Public State, a, Param1, Param2, Param3, CommandMon, Param1Mon, Param2Mon, Param3Mon As Integer
-    Public Value0mon, Value1Mon, Value2Mon, Value3Mon As Integer
+    Public State, CommandCode, Param1, Param2, Param3, CommandMon, Param1Mon, Param2Mon, Param3Mon As Integer
+    Public Value0Mon, Value1Mon, Value2Mon, Value3Mon As Integer
     Public NewCommandFlag As Integer
     ''' <summary>
     ''' Every Click handler that queues or stores a value checks this flag first, so values written
@@ -203,7 +203,7 @@ Public Class Command
     Private Sub Send_State_Parameters_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Send_State_Parameters_Button.Click
         ' Code 10 plus the state number sets that state's parameters without changing state. The
         ' state change button uses 20 plus the state instead.
-        a = State + 10
+        CommandCode = State + 10
         ' The control shows seconds, and the value is sent at ten times that, as the durations are
         ' stored.
         Param1 = CInt(Param1_NumericUpDown.Value) * 10
@@ -227,8 +227,8 @@ Public Class Command
         MainForm.ParametersHaveChanged = 10
     End Sub
 
-    Private Sub Command_Send_State_Change_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Send_State_Change_Button.Click
-        a = State + 20
+    Private Sub Send_State_Change_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Send_State_Change_Button.Click
+        CommandCode = State + 20
         Param1 = CInt(Param1_NumericUpDown.Value) * 10
         If State = 0 Or State = 7 Then
             Param2 = 0
@@ -306,7 +306,7 @@ Public Class Command
             Param3 = 0
             ' Codes 31 to 34 are P minimum, P maximum, S minimum and S maximum. Only Param1
             ' carries data.
-            a = 31
+            CommandCode = 31
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 31
         End If
@@ -324,7 +324,7 @@ Public Class Command
             Param1 = ((PMX_NumericUpDown.Value * 1023) / 5)
             Param2 = 0
             Param3 = 0
-            a = 32
+            CommandCode = 32
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 32
         End If
@@ -341,7 +341,7 @@ Public Class Command
             Param1 = ((SMN_NumericUpDown.Value * 1023) / 5)
             Param2 = 0
             Param3 = 0
-            a = 33
+            CommandCode = 33
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 33
         End If
@@ -358,7 +358,7 @@ Public Class Command
             Param1 = ((SMX_NumericUpDown.Value * 1023) / 5)
             Param2 = 0
             Param3 = 0
-            a = 34
+            CommandCode = 34
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 34
         End If
@@ -373,7 +373,7 @@ Public Class Command
             Param1 = PG_NumericUpDown.Value
             Param2 = 0
             Param3 = 0
-            a = 36
+            CommandCode = 36
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 36
         End If
@@ -386,7 +386,7 @@ Public Class Command
             Param1 = IG_NumericUpDown.Value
             Param2 = 0
             Param3 = 0
-            a = 37
+            CommandCode = 37
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 37
         End If
@@ -399,7 +399,7 @@ Public Class Command
             Param1 = DG_NumericUpDown.Value
             Param2 = 0
             Param3 = 0
-            a = 38
+            CommandCode = 38
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 38
         End If
@@ -442,7 +442,7 @@ Public Class Command
             Param3 = 0
             ' Lock type and lock side share code 41, and both send the whole register, so each
             ' change also resends the other's bits.
-            a = 41
+            CommandCode = 41
             NewCommandFlag = 1
             MainForm.ParametersHaveChanged = 41
         End If
@@ -462,7 +462,7 @@ Public Class Command
         Param1 = Control_Register
         Param2 = 0
         Param3 = 0
-        a = 41
+        CommandCode = 41
         NewCommandFlag = 1
         MainForm.ParametersHaveChanged = 41
 
@@ -483,7 +483,7 @@ Public Class Command
         ' was changed.
         Param2 = ((Intensity_NumericUpDown.Value * 1023) / 5)
         Param3 = 0
-        a = 40
+        CommandCode = 40
         NewCommandFlag = 1
         MainForm.ParametersHaveChanged = 40
 
@@ -499,7 +499,7 @@ Public Class Command
         Param1 = ((Offset_NumericUpDown.Value * 1023) / 5)
         Param2 = ((Intensity_NumericUpDown.Value * 1023) / 5)
         Param3 = 0
-        a = 40
+        CommandCode = 40
         NewCommandFlag = 1
         MainForm.ParametersHaveChanged = 40
 
@@ -515,7 +515,7 @@ Public Class Command
         LoadUserParameters.ShowDialog()
     End Sub
 
-    Private Sub Save_User_Parameters_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_User_Paraeters_Button.Click
+    Private Sub Save_User_Parameters_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save_User_Parameters_Button.Click
         SaveUserParameters.ShowDialog()
         ' Saving resets ParametersHaveChanged to 0.
         MainForm.ParametersHaveChanged = 0

@@ -2,7 +2,7 @@ Public Class LoadDefaultParameters
 
     Private Sub Confirm_Button_Click(sender As System.Object, e As System.EventArgs) Handles Confirm_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Command.a = 10101     'set command.a to default parameters id
+        Command.CommandCode = 10101     'set command.CommandCode to default parameters id
         Command.NewCommandFlag = 1          'raise command ready flag
         Me.Close()
     End Sub

@@ -2,7 +2,7 @@ Public Class LoadUserParameters
 
     Private Sub Confirm_Button_Click(sender As System.Object, e As System.EventArgs) Handles Confirm_Button.Click
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
-        Command.a = 10202     'set command.a to userparamwtr id
+        Command.CommandCode = 10202     'set command.CommandCode to userparamwtr id
         ' Raised only after the id is stored, so the command is never flagged ready without its
         ' id.
         Command.NewCommandFlag = 1          'raise command ready flag

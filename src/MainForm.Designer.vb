@@ -27,7 +27,7 @@ Partial Class MainForm
     Friend WithEvents RangeUnits As System.Windows.Forms.Label
     Friend WithEvents Graph_Averaging_CheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents Pmode_V_Label As System.Windows.Forms.Label
-    Friend WithEvents Pmode__Label As System.Windows.Forms.Label
+    Friend WithEvents Pmode_Label As System.Windows.Forms.Label
     Friend WithEvents Pmode_Value As System.Windows.Forms.Label
     Friend WithEvents Smode_V_Label As System.Windows.Forms.Label
     Friend WithEvents Smode_Label As System.Windows.Forms.Label
@@ -40,7 +40,7 @@ Partial Class MainForm
     Friend WithEvents Heater_Drive_Value As System.Windows.Forms.Label
     Friend WithEvents State_Label As System.Windows.Forms.Label
     Friend WithEvents State_Value As System.Windows.Forms.Label
-    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Total_Time_Label As System.Windows.Forms.Label
     Friend WithEvents Total_Time_Value As System.Windows.Forms.Label
     Friend WithEvents Time_Locked_Label As System.Windows.Forms.Label
     Friend WithEvents Time_Locked As System.Windows.Forms.Label
@@ -59,7 +59,7 @@ Partial Class MainForm
     Friend WithEvents Locked_Label As System.Windows.Forms.Label
     Friend WithEvents Error_Label As System.Windows.Forms.Label
     Friend WithEvents Emoticon As System.Windows.Forms.Button
-    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents Laser_Name_Label As System.Windows.Forms.Label
     Friend WithEvents Lock_Type_Label As System.Windows.Forms.Label
     Friend WithEvents Lock_Type_Value As System.Windows.Forms.Label
     Friend WithEvents Lock_Side_Label As System.Windows.Forms.Label
@@ -67,7 +67,7 @@ Partial Class MainForm
     Friend WithEvents Offset_Intensity_Label As System.Windows.Forms.Label
     Friend WithEvents Offset_Intensity_Value As System.Windows.Forms.Label
     Friend WithEvents Offset_Intensity_V_Label As System.Windows.Forms.Label
-    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Grid_Seconds_Label As System.Windows.Forms.Label
     Friend WithEvents Axis_Label_Samples As System.Windows.Forms.Label
     Friend WithEvents YAxis_Label As System.Windows.Forms.Button
 End Class

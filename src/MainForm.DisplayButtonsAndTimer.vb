@@ -244,9 +244,9 @@ Partial Public Class MainForm
       If SerialPort1.IsOpen Then
 
         ' Wire format is "a:Param1:Param2:Param3:*" with whole numbers, e.g. "3:100:0:0:*".
-        SerialPort1.WriteLine(Command.a.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":" + "*")
+        SerialPort1.WriteLine(Command.CommandCode.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":" + "*")
 
-        Command.Message_Textbox1.Text = Command.a.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":" + "*"
+        Command.Message_Textbox1.Text = Command.CommandCode.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":" + "*"
 
       End If
 
@@ -364,8 +364,8 @@ Partial Public Class MainForm
         Heater_Drive_Value.Text = Heater.ToString("00.0")
         ' A Heater of 99 gives Log10(100) * 127 = 254, and 0 gives 0, so yellow brightness tracks
         ' drive on a log scale.
-        temp1 = Log10(Heater + 1) * 127  'To dim out the LED for low values, this constant value will be used
-        Heater_LED.ForeColor = System.Drawing.Color.FromArgb(temp1, temp1, 0)
+        heaterLEDLevel = Log10(Heater + 1) * 127  'To dim out the LED for low values, this constant value will be used
+        Heater_LED.ForeColor = System.Drawing.Color.FromArgb(heaterLEDLevel, heaterLEDLevel, 0)
 
         If Not State = 5 Then
           Locked_LED.ForeColor = System.Drawing.Color.FromArgb(0, 0, 0)
@@ -414,10 +414,10 @@ Partial Public Class MainForm
       Command.TextBox_Param1.Text = Command.Param1Mon.ToString("#0")
       Command.TextBox_Param2.Text = Command.Param2Mon.ToString("#0")
       Command.TextBox_Param3.Text = Command.Param3Mon.ToString("#0")
-      Command.TextBox_Value0.Text = Command.Value0mon.ToString("#0")
+      Command.TextBox_Value0.Text = Command.Value0Mon.ToString("#0")
       Command.TextBox_Value1.Text = Command.Value1Mon.ToString("#0")
       Command.TextBox_Value2.Text = Command.Value2Mon.ToString("#0")
-      Command.Textbox_Value3.Text = Command.Value3Mon.ToString("#0")
+      Command.TextBox_Value3.Text = Command.Value3Mon.ToString("#0")
 
       'This displays the returned Locking Command Block values in Form Command.
 

@@ -34,7 +34,7 @@ Partial Public Class MainForm
         Me.RangeUnits = New System.Windows.Forms.Label
         Me.Graph_Averaging_CheckBox = New System.Windows.Forms.CheckBox
         Me.Pmode_V_Label = New System.Windows.Forms.Label
-        Me.Pmode__Label = New System.Windows.Forms.Label
+        Me.Pmode_Label = New System.Windows.Forms.Label
         Me.Pmode_Value = New System.Windows.Forms.Label
         Me.Smode_V_Label = New System.Windows.Forms.Label
         Me.Smode_Label = New System.Windows.Forms.Label
@@ -47,7 +47,7 @@ Partial Public Class MainForm
         Me.Heater_Drive_Value = New System.Windows.Forms.Label
         Me.State_Label = New System.Windows.Forms.Label
         Me.State_Value = New System.Windows.Forms.Label
-        Me.Label2 = New System.Windows.Forms.Label
+        Me.Total_Time_Label = New System.Windows.Forms.Label
         Me.Total_Time_Value = New System.Windows.Forms.Label
         Me.Time_Locked_Label = New System.Windows.Forms.Label
         Me.Time_Locked = New System.Windows.Forms.Label
@@ -65,7 +65,7 @@ Partial Public Class MainForm
         Me.Htr_Drive_Label = New System.Windows.Forms.Label
         Me.Locked_Label = New System.Windows.Forms.Label
         Me.Error_Label = New System.Windows.Forms.Label
-        Me.Label1 = New System.Windows.Forms.Label
+        Me.Laser_Name_Label = New System.Windows.Forms.Label
         Me.Lock_Type_Label = New System.Windows.Forms.Label
         Me.Lock_Type_Value = New System.Windows.Forms.Label
         Me.Lock_Side_Label = New System.Windows.Forms.Label
@@ -73,7 +73,7 @@ Partial Public Class MainForm
         Me.Offset_Intensity_Label = New System.Windows.Forms.Label
         Me.Offset_Intensity_Value = New System.Windows.Forms.Label
         Me.Offset_Intensity_V_Label = New System.Windows.Forms.Label
-        Me.Label3 = New System.Windows.Forms.Label
+        Me.Grid_Seconds_Label = New System.Windows.Forms.Label
         Me.Axis_Label_Samples = New System.Windows.Forms.Label
         Me.YAxis_Label = New System.Windows.Forms.Button
         Me.Emoticon = New System.Windows.Forms.Button
@@ -274,16 +274,16 @@ Partial Public Class MainForm
         Me.Pmode_V_Label.Text = "V"
         Me.Pmode_V_Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Pmode__Label
+        'Pmode_Label
         '
-        Me.Pmode__Label.AutoSize = True
-        Me.Pmode__Label.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Pmode__Label.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(140, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.Pmode__Label.Location = New System.Drawing.Point(40, 29)
-        Me.Pmode__Label.Name = "Pmode__Label"
-        Me.Pmode__Label.Size = New System.Drawing.Size(67, 18)
-        Me.Pmode__Label.TabIndex = 132
-        Me.Pmode__Label.Text = "P-Mode:"
+        Me.Pmode_Label.AutoSize = True
+        Me.Pmode_Label.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Pmode_Label.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(140, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Pmode_Label.Location = New System.Drawing.Point(40, 29)
+        Me.Pmode_Label.Name = "Pmode_Label"
+        Me.Pmode_Label.Size = New System.Drawing.Size(67, 18)
+        Me.Pmode_Label.TabIndex = 132
+        Me.Pmode_Label.Text = "P-Mode:"
         '
         'Pmode_Value
         '
@@ -411,16 +411,16 @@ Partial Public Class MainForm
         Me.State_Value.TabIndex = 148
         Me.State_Value.Text = "Not Connected"
         '
-        'Label2
+        'Total_Time_Label
         '
-        Me.Label2.AutoSize = True
-        Me.Label2.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label2.ForeColor = System.Drawing.Color.Chocolate
-        Me.Label2.Location = New System.Drawing.Point(30, 62)
-        Me.Label2.Name = "Label2"
-        Me.Label2.Size = New System.Drawing.Size(86, 18)
-        Me.Label2.TabIndex = 153
-        Me.Label2.Text = "Total Time:"
+        Me.Total_Time_Label.AutoSize = True
+        Me.Total_Time_Label.Font = New System.Drawing.Font("Arial", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Total_Time_Label.ForeColor = System.Drawing.Color.Chocolate
+        Me.Total_Time_Label.Location = New System.Drawing.Point(30, 62)
+        Me.Total_Time_Label.Name = "Total_Time_Label"
+        Me.Total_Time_Label.Size = New System.Drawing.Size(86, 18)
+        Me.Total_Time_Label.TabIndex = 153
+        Me.Total_Time_Label.Text = "Total Time:"
         '
         'Total_Time_Value
         '
@@ -641,16 +641,16 @@ Partial Public Class MainForm
         Me.Error_Label.Text = "Error"
         Me.Error_Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label1
+        'Laser_Name_Label
         '
-        Me.Label1.AutoSize = True
-        Me.Label1.Font = New System.Drawing.Font("Arial", 8.0!)
-        Me.Label1.ForeColor = System.Drawing.Color.Black
-        Me.Label1.Location = New System.Drawing.Point(798, 102)
-        Me.Label1.Name = "Label1"
-        Me.Label1.Size = New System.Drawing.Size(49, 14)
-        Me.Label1.TabIndex = 188
-        Me.Label1.Text = "Sir HeNe"
+        Me.Laser_Name_Label.AutoSize = True
+        Me.Laser_Name_Label.Font = New System.Drawing.Font("Arial", 8.0!)
+        Me.Laser_Name_Label.ForeColor = System.Drawing.Color.Black
+        Me.Laser_Name_Label.Location = New System.Drawing.Point(798, 102)
+        Me.Laser_Name_Label.Name = "Laser_Name_Label"
+        Me.Laser_Name_Label.Size = New System.Drawing.Size(49, 14)
+        Me.Laser_Name_Label.TabIndex = 188
+        Me.Laser_Name_Label.Text = "Sir HeNe"
         '
         'Lock_Type_Label
         '
@@ -729,17 +729,17 @@ Partial Public Class MainForm
         Me.Offset_Intensity_V_Label.Text = "V"
         Me.Offset_Intensity_V_Label.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         '
-        'Label3
+        'Grid_Seconds_Label
         '
-        Me.Label3.BackColor = System.Drawing.SystemColors.Control
-        Me.Label3.Font = New System.Drawing.Font("Arial", 12.0!)
-        Me.Label3.Location = New System.Drawing.Point(316, 490)
-        Me.Label3.MaximumSize = New System.Drawing.Size(500, 20)
-        Me.Label3.MinimumSize = New System.Drawing.Size(10, 20)
-        Me.Label3.Name = "Label3"
-        Me.Label3.Size = New System.Drawing.Size(378, 20)
-        Me.Label3.TabIndex = 196
-        Me.Label3.Text = "Seconds Between Grid Lines for New Samples"
+        Me.Grid_Seconds_Label.BackColor = System.Drawing.SystemColors.Control
+        Me.Grid_Seconds_Label.Font = New System.Drawing.Font("Arial", 12.0!)
+        Me.Grid_Seconds_Label.Location = New System.Drawing.Point(316, 490)
+        Me.Grid_Seconds_Label.MaximumSize = New System.Drawing.Size(500, 20)
+        Me.Grid_Seconds_Label.MinimumSize = New System.Drawing.Size(10, 20)
+        Me.Grid_Seconds_Label.Name = "Grid_Seconds_Label"
+        Me.Grid_Seconds_Label.Size = New System.Drawing.Size(378, 20)
+        Me.Grid_Seconds_Label.TabIndex = 196
+        Me.Grid_Seconds_Label.Text = "Seconds Between Grid Lines for New Samples"
         '
         'Axis_Label_Samples
         '
@@ -900,7 +900,7 @@ Partial Public Class MainForm
         Me.ClientSize = New System.Drawing.Size(880, 597)
         Me.Controls.Add(Me.YAxis_Label)
         Me.Controls.Add(Me.Axis_Label_Samples)
-        Me.Controls.Add(Me.Label3)
+        Me.Controls.Add(Me.Grid_Seconds_Label)
         Me.Controls.Add(Me.Offset_Intensity_V_Label)
         Me.Controls.Add(Me.Offset_Intensity_Label)
         Me.Controls.Add(Me.Offset_Intensity_Value)
@@ -908,7 +908,7 @@ Partial Public Class MainForm
         Me.Controls.Add(Me.Lock_Side_Value)
         Me.Controls.Add(Me.Lock_Type_Label)
         Me.Controls.Add(Me.Lock_Type_Value)
-        Me.Controls.Add(Me.Label1)
+        Me.Controls.Add(Me.Laser_Name_Label)
         Me.Controls.Add(Me.Emoticon)
         Me.Controls.Add(Me.Error_Label)
         Me.Controls.Add(Me.Locked_Label)
@@ -925,7 +925,7 @@ Partial Public Class MainForm
         Me.Controls.Add(Me.Time_Locked_Label)
         Me.Controls.Add(Me.Time_Locked)
         Me.Controls.Add(Me.Total_Time_Value)
-        Me.Controls.Add(Me.Label2)
+        Me.Controls.Add(Me.Total_Time_Label)
         Me.Controls.Add(Me.State_Label)
         Me.Controls.Add(Me.State_Value)
         Me.Controls.Add(Me.Heater_Drive_Percent_Label)
@@ -938,7 +938,7 @@ Partial Public Class MainForm
         Me.Controls.Add(Me.Smode_Label)
         Me.Controls.Add(Me.Smode_Value)
         Me.Controls.Add(Me.Pmode_V_Label)
-        Me.Controls.Add(Me.Pmode__Label)
+        Me.Controls.Add(Me.Pmode_Label)
         Me.Controls.Add(Me.Pmode_Value)
         Me.Controls.Add(Me.Graph_Averaging_CheckBox)
         Me.Controls.Add(Me.RangeUnits)

@@ -17,12 +17,12 @@ Partial Public Class MainForm
             If SaveChangedParameters.DialogResult = DialogResult.Yes Then
                 ' Every field is set before the write so the line always has four values. The
                 ' format is "a:p1:p2:p3:*" followed by CR.
-                Command.a = 10303
+                Command.CommandCode = 10303
 
                 Command.Param1 = 0
                 Command.Param2 = 0
                 Command.Param3 = 0
-                SerialPort1.WriteLine(Command.a.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":*")
+                SerialPort1.WriteLine(Command.CommandCode.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":*")
             End If
         End If
 
@@ -61,11 +61,11 @@ Partial Public Class MainForm
         ScrollRate = NumericUpDown_Scale.Value
 
         '   *** Display Sample Scale label
-        temp2 = 122.5 / SampleFrequency * NumericUpDown_Scale.Value
-        If temp2 >= 100 Then
-            Axis_Label_Samples.Text = temp2.ToString("###00")
+        gridLineSeconds = 122.5 / SampleFrequency * NumericUpDown_Scale.Value
+        If gridLineSeconds >= 100 Then
+            Axis_Label_Samples.Text = gridLineSeconds.ToString("###00")
         Else
-            Axis_Label_Samples.Text = temp2.ToString("####.0")
+            Axis_Label_Samples.Text = gridLineSeconds.ToString("####.0")
         End If
 
 
@@ -167,7 +167,7 @@ Partial Public Class MainForm
         AddHandler myMenuItemfinish.Click, AddressOf myMenuItemfinish_Click
         AddHandler myMenuItemLogFile.Click, AddressOf myMenuItemLogFile_Click
         AddHandler myMenuItemCommand.Click, AddressOf myMenuItemCommand_Click
-        AddHandler myMenuItemUSBPort.Popup, AddressOf myMenuItemUSBPort_Click
+        AddHandler myMenuItemUSBPort.Popup, AddressOf myMenuItemUSBPort_Popup
 
         RangeUnits.Text = UnitLabel.Text
         RangeUnits.Visible = True
@@ -243,7 +243,7 @@ Partial Public Class MainForm
         Command.State = 0
 
         ' the default is to send a none
-        Command.a = 0
+        Command.CommandCode = 0
         Command.Param1 = 0
         Command.Param2 = 0
         Command.Param3 = 0
@@ -334,7 +334,7 @@ Partial Public Class MainForm
                 System.Threading.Thread.Sleep(2000)
                 ' The command is not written here; it is only marked as new through
                 ' NewCommandFlag.
-                Command.a = 10505
+                Command.CommandCode = 10505
                 Command.NewCommandFlag = 1
                 Total_Time_Value.Visible = True
                 Pmode_Value.Visible = True

@@ -50,7 +50,7 @@ Partial Public Class MainForm
     End Sub
 
     'handle averaging slider
-    Private Sub TrackBar1_selectionchangecommitted(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
+    Private Sub TrackBar1_Scroll(sender As Object, e As EventArgs) Handles TrackBar1.Scroll
         'because log10 is most sensitive near 0, keep the bottom of the log scale small to increase dynamic range
         averagingValue = 1000.0 * (1.0 - 1 / 10 ^ (TrackBar1.Value / 333.0))
         ' The label shows 1 - 10^(-value/333), so slider 0 gives 0.000, 333 gives 0.900 and 666
@@ -98,12 +98,12 @@ Partial Public Class MainForm
         ' Time span is 122.5 / SampleFrequency per sample; for example 200 samples at
         ' SampleFrequency 122.5 gives 200. A zero SampleFrequency gives Infinity here rather than
         ' an exception.
-        temp2 = 122.5 / SampleFrequency * Convert.ToDouble(NumericUpDown_Scale.Value)
-        If temp2 >= 100 Then
-            Axis_Label_Samples.Text = temp2.ToString("###00")
+        gridLineSeconds = 122.5 / SampleFrequency * Convert.ToDouble(NumericUpDown_Scale.Value)
+        If gridLineSeconds >= 100 Then
+            Axis_Label_Samples.Text = gridLineSeconds.ToString("###00")
         Else
             ' "####.0" drops the leading zero, so 0.5 shows as ".5".
-            Axis_Label_Samples.Text = temp2.ToString("####.0")
+            Axis_Label_Samples.Text = gridLineSeconds.ToString("####.0")
         End If
     End Sub
 

@@ -122,7 +122,7 @@ Partial Public Class MainForm
                         ElseIf LowSpeedCode = 104 Then
                             Command.Param3Mon = LowSpeedData
                         ElseIf LowSpeedCode = 110 Then
-                            Command.Value0mon = LowSpeedData
+                            Command.Value0Mon = LowSpeedData
                         ElseIf LowSpeedCode = 111 Then
                             Command.Value1Mon = LowSpeedData
                         ElseIf LowSpeedCode = 112 Then
@@ -310,7 +310,7 @@ Partial Public Class MainForm
 #End Region
 
 
-    Private Sub myMenuItemUSBPort_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub myMenuItemUSBPort_Popup(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim mi As MenuItem
         Dim i As Integer
 
@@ -355,7 +355,7 @@ Partial Public Class MainForm
 
     Private Sub myMenuItemLogFile_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        Dim OpenFileDialog5 = New SaveFileDialog()
+        Dim logFileDialog = New SaveFileDialog()
 
         ' The menu caption holds the open/closed state. Any caption other than the exact close
         ' text takes the open path.
@@ -370,18 +370,18 @@ Partial Public Class MainForm
             Logfile_Label.Visible = False
             myMenuItemLogFile.Text = "& Open Log File"
         Else
-            OpenFileDialog5.FileName = currentcapturefile
-            OpenFileDialog5.Filter = "Log Files |*.txt|All Files | *.*"
-            OpenFileDialog5.Title = "Select a Log File for Capture of Measurement Data"
-            If OpenFileDialog5.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                captureFileName = OpenFileDialog5.FileName.ToString
+            logFileDialog.FileName = currentcapturefile
+            logFileDialog.Filter = "Log Files |*.txt|All Files | *.*"
+            logFileDialog.Title = "Select a Log File for Capture of Measurement Data"
+            If logFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+                captureFileName = logFileDialog.FileName.ToString
                 ' Append is False, so choosing an existing file overwrites it.
                 captureFile = My.Computer.FileSystem.OpenTextFileWriter(captureFileName, False)
                 ' Opening a file only allows capture; writing starts when Capture_Button sets
                 ' Capture_Flag.
                 Capture_Enable = 1
                 myMenuItemLogFile.Text = "&Close Log File"
-                currentcapturefile = Path.GetFileName(OpenFileDialog5.FileName)
+                currentcapturefile = Path.GetFileName(logFileDialog.FileName)
                 Logfile_Text.Visible = True
                 Logfile_Label.Visible = True
                 Logfile_Text.Text = currentcapturefile.ToString
@@ -536,7 +536,7 @@ Partial Public Class MainForm
             End If
         End If
     End Sub
-    Private Sub Mode_Error_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Loop_Difference_Button.Click
+    Private Sub Loop_Difference_Button_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Loop_Difference_Button.Click
         Pmode_Button.BackgroundImage = My.Resources.InActiveButton4
         Pmode_Button.ForeColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Black)
 

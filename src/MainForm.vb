@@ -215,8 +215,8 @@ Partial Public Class MainForm
     Dim range As Double = 0 'This is the range that the Y-Axis is set to when the GUI starts
     Dim ScrollRate As Integer = 1 'This variable is used to tell the chart how many data points to display
     Public MFLoaded As Integer = 0 'This variable lets the GUI know whether or not a ,mod file has been loaded
-    Private temp1 As Integer = 0
-    Private temp2 As Double = 0
+    Private heaterLEDLevel As Integer = 0
+    Private gridLineSeconds As Double = 0
 
 
     Private zero As Double = 0    'This variable is used to zero out the plot

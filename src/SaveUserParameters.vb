@@ -5,8 +5,8 @@ Public Class SaveUserParameters
 
         Me.DialogResult = Windows.Forms.DialogResult.OK
         'Set Command bit
-        Command.a = 10303 ' enable user settings to be overwritten.
-        ' Set the flag only after Command.a holds the new code.
+        Command.CommandCode = 10303 ' enable user settings to be overwritten.
+        ' Set the flag only after Command.CommandCode holds the new code.
         Command.NewCommandFlag = 1
 
         'system no longer needs parameter changed?

@@ -22,10 +22,10 @@ Public Class CommandTests
                            command.Param2_NumericUpDown.Value = 50
                            command.Send_State_Parameters_Button.PerformClick()
                        End Sub)
-            Assert.Equal({12, 300, 128}, {command.a, command.Param1, command.Param2})
+            Assert.Equal({12, 300, 128}, {command.CommandCode, command.Param1, command.Param2})
             Assert.Equal(10, program.Window.ParametersHaveChanged)
             program.Ui(Sub() command.Send_State_Change_Button.PerformClick())
-            Assert.Equal({22, 300, 128, 220}, {command.a, command.Param1, command.Param2, command.Param3})
+            Assert.Equal({22, 300, 128, 220}, {command.CommandCode, command.Param1, command.Param2, command.Param3})
 
             ' The P-mode minimum stays a volt below the maximum.
             program.Ui(Sub()
@@ -34,7 +34,7 @@ Public Class CommandTests
                        End Sub)
             program.Raise(command.PMN_NumericUpDown, "OnClick")
             Assert.Equal(2D, program.Ui(Function() command.PMN_NumericUpDown.Value))
-            Assert.Equal({31, 409}, {command.a, command.Param1})
+            Assert.Equal({31, 409}, {command.CommandCode, command.Param1})
             program.Ui(Sub() command.Command_Close_Button.PerformClick())
             program.Completes(shown)
         End Using
