@@ -14,16 +14,16 @@ Partial Public Class MainForm
   Private Sub Heater_Button_Click(sender As System.Object, e As System.EventArgs) Handles Heater_Button.Click
     ' The ForeColor set here marks which button is active. The Tick handler picks the gauge value
     ' by testing ForeColor for ActiveCaptionText.
-    Pmode_Button.BackgroundImage = My.Resources.ResourceManager.GetObject("InActiveButton4")
+    Pmode_Button.BackgroundImage = My.Resources.InActiveButton4
     Pmode_Button.ForeColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Black)
 
-    Smode_Button.BackgroundImage = My.Resources.ResourceManager.GetObject("InActiveButton4")
+    Smode_Button.BackgroundImage = My.Resources.InActiveButton4
     Smode_Button.ForeColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Black)
 
-    Loop_Difference_Button.BackgroundImage = My.Resources.ResourceManager.GetObject("InActiveButton4")
+    Loop_Difference_Button.BackgroundImage = My.Resources.InActiveButton4
     Loop_Difference_Button.ForeColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Black)
 
-    Heater_Button.BackgroundImage = My.Resources.ResourceManager.GetObject("ActiveButton6")
+    Heater_Button.BackgroundImage = My.Resources.ActiveButton6
     Heater_Button.ForeColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ActiveCaptionText)
 
     UnitLabel.Visible = True
@@ -58,7 +58,7 @@ Partial Public Class MainForm
       Compression_Label.Visible = True
       NumericUpDown_Scale.Visible = True
       ComboBox_Range.Visible = True
-      YAxis_Label.Image = My.Resources.ResourceManager.GetObject("Percent1")
+      YAxis_Label.Image = My.Resources.Percent1
 
       ' Non-numeric range text gives NaN limits, which means automatic Y scaling. Numeric text
       ' fixes the axis at 0 to 100.
@@ -118,7 +118,7 @@ Partial Public Class MainForm
     If Suspend.Text.Equals("Suspend") Then
 
       Suspend.Text = "Resume"
-      Suspend.BackgroundImage = My.Resources.ResourceManager.GetObject("YellowButton1")
+      Suspend.BackgroundImage = My.Resources.YellowButton1
       Suspend.ForeColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.ActiveCaptionText)
 
       ' Snapshot taken at suspend, used by the resume branch to work out the corrections.
@@ -132,7 +132,7 @@ Partial Public Class MainForm
     Else
 
       Suspend.Text = "Suspend"
-      Suspend.BackgroundImage = My.Resources.ResourceManager.GetObject("InActiveButton4")
+      Suspend.BackgroundImage = My.Resources.InActiveButton4
       Suspend.ForeColor = System.Drawing.Color.FromKnownColor(System.Drawing.KnownColor.Black)
 
       ' Each correction grows by how far the value moved while suspended. A value of 10 at suspend
@@ -158,7 +158,6 @@ Partial Public Class MainForm
   Private Sub Timer1_Tick(sender As System.Object, e As System.EventArgs) Handles Timer1.Tick
 
     Dim TotalTimeSpan As TimeSpan
-    Dim ThisTime As Double
     Dim LockTimeSpan As TimeSpan
 
     '*****
@@ -187,43 +186,43 @@ Partial Public Class MainForm
     ' sign. Otherwise the image from the last change stays.
     If Not PreviousDisplayState = DisplayState Or ModeDifferenceChangeSignFlag = 1 Then
       If State = 0 Then
-        Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Startup1s")
+        Emoticon.BackgroundImage = My.Resources.Smiley_Startup1s
       ElseIf State = 1 Then
         If ModeDifference > 0 Then
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Warmup1ls")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Warmup1ls
         Else
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Warmup1rs")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Warmup1rs
         End If
       ElseIf State = 2 Then
         If ModeDifference > 0 Then
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Heating1ls")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Heating1ls
         Else
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Heating1rs")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Heating1rs
         End If
         '*************
       ElseIf State = 3 Then
         If ModeDifference > 0 Then
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Locking1ls")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Locking1ls
         Else
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Locking1rs")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Locking1rs
         End If
         '*************
       ElseIf State = 4 Then
         If ModeDifference > 0 Then
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Cooling1ls")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Cooling1ls
         Else
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Cooling1rs")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Cooling1rs
         End If
       ElseIf State = 5 Then
-        Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Locked1s")
+        Emoticon.BackgroundImage = My.Resources.Smiley_Locked1s
       ElseIf State = 6 Then
         If ModeDifference > 0 Then
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Hangout1ls")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Hangout1ls
         Else
-          Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Hangout1rs")
+          Emoticon.BackgroundImage = My.Resources.Smiley_Hangout1rs
         End If
       ElseIf State = 7 Then
-        Emoticon.BackgroundImage = My.Resources.ResourceManager.GetObject("Smiley_Error1s")
+        Emoticon.BackgroundImage = My.Resources.Smiley_Error1s
       End If
     End If
     '************** End of New Coloring Emoticon smiley face section  *********************************************
@@ -319,10 +318,7 @@ Partial Public Class MainForm
 
       '*****  This converts the total run time to hrs : mins : secs and puts it on the display  *****
 
-      ThisTime = 0
-      ThisTime = (TotalTime)                  'TotalTime was defined way back in form 1 MainForm
-
-      TotalTimeSpan = TimeSpan.FromSeconds(ThisTime)
+      TotalTimeSpan = TimeSpan.FromSeconds(TotalTime)
 
       ' Only the Hours component is used, so times past 24 h wrap around: 90000 s shows 01:00:00.
       Total_Time_Value.Text = TotalTimeSpan.Hours.ToString.PadLeft(2, "0"c) & _
@@ -458,7 +454,7 @@ Partial Public Class MainForm
         Command.LockingTolerance = Command.LCB(7)
         Command.ReLockCount = Command.LCB(8)
 
-        Command.PG_NumericUpDown.Value = CDec(Command.LCB(9))
+        Command.PG_NumericUpDown.Value = Command.LCB(9)
         Command.IG_NumericUpDown.Value = Command.LCB(10)
         Command.DG_NumericUpDown.Value = Command.LCB(11)
 

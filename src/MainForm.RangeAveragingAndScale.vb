@@ -85,11 +85,8 @@ Partial Public Class MainForm
     End Sub
 
     Private Sub State_Label_Click(sender As Object, e As EventArgs) Handles State_Label.Click
-        Dim t As Integer = 0
         If SerialPort1.IsOpen = True Then
-            ' The custom format "1" holds no digit placeholder, so this always sends the literal
-            ' "1" plus NewLine whatever t is.
-            SerialPort1.WriteLine(t.ToString("1"))
+            SerialPort1.WriteLine("1")
         End If
     End Sub
 

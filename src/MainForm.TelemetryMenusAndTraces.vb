@@ -92,7 +92,7 @@ Partial Public Class MainForm
                         ElseIf LowSpeedCode = 8 Then
                             ' Dividing by 100 gives hertz with two decimals, e.g. 1050 gives 10.5
                             ' Hz.
-                            SampleFrequency = CDbl(LowSpeedData / 100)
+                            SampleFrequency = LowSpeedData / 100
                         ElseIf LowSpeedCode = 10 Then
                             FirmwareVersion = LowSpeedData
                         ElseIf LowSpeedCode = 11 Then
@@ -317,7 +317,7 @@ Partial Public Class MainForm
         ' Port items are removed in reverse order and rebuilt on each open, so the submenu lists
         ' only the ports present now.
         For i = menuItems.Count - 1 To 0 Step -1
-            mi = CType(menuItems.Item(i), MenuItem)
+            mi = menuItems.Item(i)
             myMenuItemUSBPort.MenuItems.Remove(mi)
         Next
 
@@ -374,7 +374,7 @@ Partial Public Class MainForm
             logFileDialog.Filter = "Log Files |*.txt|All Files | *.*"
             logFileDialog.Title = "Select a Log File for Capture of Measurement Data"
             If logFileDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                captureFileName = logFileDialog.FileName.ToString
+                captureFileName = logFileDialog.FileName
                 ' Append is False, so choosing an existing file overwrites it.
                 captureFile = My.Computer.FileSystem.OpenTextFileWriter(captureFileName, False)
                 ' Opening a file only allows capture; writing starts when Capture_Button sets
@@ -384,7 +384,7 @@ Partial Public Class MainForm
                 currentcapturefile = Path.GetFileName(logFileDialog.FileName)
                 Logfile_Text.Visible = True
                 Logfile_Label.Visible = True
-                Logfile_Text.Text = currentcapturefile.ToString
+                Logfile_Text.Text = currentcapturefile
             End If
         End If
     End Sub
