@@ -83,7 +83,7 @@ Partial Public Class MainForm
     Private myMenuItemNew As New MenuItem("&New") 'New File
     Private myMenuItemUSBSubMenuCOMPorts As New MenuItem("&DummyText") 'COM Port Submenu
     Private mnuBar As New MainMenu 'Menu Bar used to hold menu items
-    Private spDrLine As String = "" 'Used for sending direct commands via the GUI.
+    Private spDrLine As String = "" 'received text held until a line feed completes it
 
     Private spBuffer As String = "" 'buffer to temporarily store reading
 
@@ -147,7 +147,6 @@ Partial Public Class MainForm
     Public PreviousModeDifferenceAverage As Double = 0
     Public HeaterAverage As Double = 0
     Public PreviousHeaterAverage As Double = 0
-    ' These next four variables are currently not used. They were being used as part of a modification of the averaging algorithm that was later deemed unnecessary
     Private averagingFromCurrentPmode As Double = 0
     Private averagingFromCurrentSmode As Double = 0
     Private averagingFromCurrentModeDifference As Double = 0
@@ -193,7 +192,7 @@ Partial Public Class MainForm
     Dim serialnumberdifference As ULong = 0 'Used to determine whether or not you have missed a serial number
     Public Wavelength As Double = 632.991372
 
-    Public counter As Double = 0 'This variable is used in the sinewave simulation that is used in the absence of the hardware for those who are using the GUI to test new   
+    Public counter As Double = 0 'This variable is used in the sinewave simulation that is used in the absence of the hardware for those who are using the GUI to test new features.  It does nothing in the actual machine.
     Dim simulatedData As String
     Public EDEnabled As Integer = 1
     ''' <summary>
@@ -201,11 +200,7 @@ Partial Public Class MainForm
     ''' stays signaled for every waiter until Reset is called.
     ''' </summary>
     Dim resetEvent As New Threading.ManualResetEvent(False)
-    ''' <summary>
-    ''' The trailing comment here finishes the sentence begun on the counter declaration and says
-    ''' nothing about IgnoreCount.
-    ''' </summary>
-    Public IgnoreCount As Integer = 0       '   features.  It does nothing in the actual machine.
+    Public IgnoreCount As Integer = 0
 
     Dim incomingData As String
 
