@@ -242,7 +242,7 @@ Partial Public Class MainForm
 
       If SerialPort1.IsOpen Then
 
-        ' Wire format is "a:Param1:Param2:Param3:*" with whole numbers, e.g. "3:100:0:0:*".
+        ' Wire format is "CommandCode:Param1:Param2:Param3:*" with whole numbers, e.g. "3:100:0:0:*".
         SerialPort1.WriteLine(Command.CommandCode.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":" + "*")
 
         Command.Message_Textbox1.Text = Command.CommandCode.ToString("0") + ":" + Command.Param1.ToString("0") + ":" + Command.Param2.ToString("0") + ":" + Command.Param3.ToString("0") + ":" + "*"

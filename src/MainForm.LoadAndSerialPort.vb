@@ -16,7 +16,7 @@ Partial Public Class MainForm
             SaveChangedParameters.ShowDialog()
             If SaveChangedParameters.DialogResult = DialogResult.Yes Then
                 ' Every field is set before the write so the line always has four values. The
-                ' format is "a:p1:p2:p3:*" followed by CR.
+                ' format is "CommandCode:p1:p2:p3:*" followed by CR.
                 Command.CommandCode = 10303
 
                 Command.Param1 = 0

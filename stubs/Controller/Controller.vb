@@ -1,7 +1,7 @@
 ' Stand-in for the uSLC1 controller, the device at the far end of the serial line. It is not the
 ' controller's firmware: it keeps a locking block (LCB) and a state, sends one telemetry line
-' "P S H SN LSC LSD" per sample, applies the "a:p1:p2:p3:*" commands it reads, and prints every line
-' it receives. Usage: Controller.exe [device end of the line, default /tmp/uslc1-device]
+' "P S H SN LSC LSD" per sample, applies the "CommandCode:p1:p2:p3:*" commands it reads, and prints
+' every line it receives. Usage: Controller.exe [device end of the line, default /tmp/uslc1-device]
 Imports System.IO
 Imports System.Threading
 
@@ -115,10 +115,10 @@ Module Controller
             If Not Integer.TryParse(fields(i), values(i)) Then Return
         Next
         SyncLock Gate
-            Dim a As Integer = values(0), p1 As Integer = values(1), p2 As Integer = values(2)
-            Select Case a
+            Dim commandCode As Integer = values(0), p1 As Integer = values(1), p2 As Integer = values(2)
+            Select Case commandCode
                 Case 10 To 17, 20 To 27
-                    Dim s As Integer = a Mod 10
+                    Dim s As Integer = commandCode Mod 10
                     SetSlot(12 + s, p1)
                     Select Case s
                         Case 1 : SetSlot(5, p2)
@@ -126,7 +126,7 @@ Module Controller
                         Case 3 : SetSlot(7, p2)
                         Case 5 : SetSlot(8, p2)
                     End Select
-                    If a >= 20 Then
+                    If commandCode >= 20 Then
                         State = s
                         If s = 5 Then LockTime = CInt(SampleNumber * 1000 \ SampleRate)
                     End If
@@ -134,7 +134,7 @@ Module Controller
                 Case 32 : SetSlot(3, p1)
                 Case 33 : SetSlot(2, p1)
                 Case 34 : SetSlot(4, p1)
-                Case 36 To 38 : SetSlot(a - 27, p1)
+                Case 36 To 38 : SetSlot(commandCode - 27, p1)
                 Case 40 : SetSlot(29, p1) : SetSlot(30, p2)
                 Case 41 : SetSlot(6, p1)
                 Case 10101 : Defaults.CopyTo(Lcb, 0)
